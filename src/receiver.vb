@@ -5,9 +5,9 @@ Imports PacketDotNet
 
 Public Class receiver
     Dim CaptureThread As Thread
-    Dim device As LivePcapDeviceList = LivePcapDeviceList.Instance
+    Dim device As LibPcapLiveDeviceList = LibPcapLiveDeviceList.Instance
 
-    Dim selectedDevice As LivePcapDevice
+    Dim selectedDevice As LibPcapLiveDevice
     Dim portnum As Integer = 0
     Dim fapster As New fapperReporter
     Dim resolve As Boolean = False
@@ -19,6 +19,7 @@ Public Class receiver
     Private Sub receiver_FormClosed(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.FormClosedEventArgs) _
         Handles MyBase.FormClosed
+        If selectedDevice IsNot Nothing Then selectedDevice.Close()
         End
     End Sub
 
@@ -39,10 +40,10 @@ Public Class receiver
             Exit Sub
         End If
 
-        Dim desc As LivePcapDevice
+        Dim desc As LibPcapLiveDevice
 
         For Each desc In device
-            cmbAdapter.Items.Add(desc.Description)
+            cmbAdapter.Items.Add(If(desc.Description, desc.Name))
         Next
        
     End Sub
@@ -64,9 +65,9 @@ Public Class receiver
             ' this one.
             fapster.MyIPAddress = System.Net.Dns.GetHostByName(System.Net.Dns.GetHostName).AddressList(0).ToString
 
-            For Each desc As LivePcapDevice In device
+            For Each desc As LibPcapLiveDevice In device
                 ' Adapters are matched by description. If two share one, the last match is used.
-                If desc.Description = cmbAdapter.SelectedItem.ToString Then
+                If If(desc.Description, desc.Name) = cmbAdapter.SelectedItem.ToString Then
                     selectedDevice = desc
                 End If
             Next
@@ -78,6 +79,7 @@ Public Class receiver
             StopToolStripMenuItem.Checked = False
         Else
             CaptureThread.Abort()
+            selectedDevice.Close()
             tmrFapTrap.Stop()
             fapster = Nothing
             cmdStart.Text = "&Start Capture"
@@ -88,7 +90,7 @@ Public Class receiver
 
     Private Sub CaptureFapper()
         AddHandler selectedDevice.OnPacketArrival, New PacketArrivalEventHandler(AddressOf device_OnPacketArrival)
-        selectedDevice.Open(DeviceMode.Normal, 1000)
+        selectedDevice.Open(DeviceModes.None, 1000)
         ' The filter drops UDP whose source is this machine's own address, so only traffic
         ' arriving from other hosts reaches the handler. It is set only after the device has been
         ' opened.
@@ -102,9 +104,10 @@ Public Class receiver
     ''' This runs on the capture thread. It only hands the source address to fapster and leaves all
     ''' control updates to the timer on the UI thread.
     ''' </summary>
-    Private Sub device_OnPacketArrival(ByVal sender As Object, ByVal e As CaptureEventArgs)
-        Dim pkt As Packet = Packet.ParsePacket(e.Packet)
-        Dim udp As UdpPacket = UdpPacket.GetEncapsulated(pkt)
+    <Obsolete>
+    Private Sub device_OnPacketArrival(ByVal sender As Object, ByVal e As PacketCapture)
+        Dim pkt As Packet = e.GetPacket().GetPacket()
+        Dim udp As UdpPacket = pkt.Extract(Of UdpPacket)()
 
         If udp IsNot Nothing Then
             Dim ip As IpPacket = CType(udp.ParentPacket, IpPacket)
@@ -226,6 +229,7 @@ Public Class receiver
     End Sub
 
     Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click
+        If selectedDevice IsNot Nothing Then selectedDevice.Close()
         End
     End Sub
 
@@ -246,7 +250,12 @@ Public Class receiver
     End Sub
 
     Private Sub nfi_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles nfi.MouseDoubleClick
+        ' Mono still reports the form minimized while Show runs, so receiver_Resize is left out
+        ' until the form is restored.
+        RemoveHandler Resize, AddressOf receiver_Resize
         Me.Show()
+        WindowState = FormWindowState.Normal
+        AddHandler Resize, AddressOf receiver_Resize
         nfi.Visible = False
     End Sub
 
@@ -277,6 +286,7 @@ Public Class receiver
     End Sub
 
     Private Sub ExitToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem2.Click
+        If selectedDevice IsNot Nothing Then selectedDevice.Close()
         End
     End Sub
 
