@@ -36,27 +36,19 @@ Public Class FormTests
             For Each box As CheckBox In {f.chkIP, f.chkCountry, f.chkRegion, f.chkCity, f.chkPostalCode, f.chkLat, f.chkLong}
                 box.Checked = False
             Next
-            Clipboard.SetDataObject("before")
-            f.cmdCopy.PerformClick()
-            Assert.Equal("before", Clipboard.GetText())
-
-            f.ResolveOnToolStripMenuItem.PerformClick()
-            Assert.True(f.ResolveOnToolStripMenuItem.Checked)
-            Assert.False(f.ResolveOffToolStripMenuItem.Checked)
-            f.cmdCopy.PerformClick()
-            Assert.Equal(vbCrLf, Clipboard.GetText())
-
-            Clipboard.SetDataObject("before")
-            f.ResolveOffToolStripMenuItem1.PerformClick()
-            Assert.False(f.ResToolStripMenuItem.Checked)
-            Assert.True(f.ResolveOffToolStripMenuItem1.Checked)
-            f.cmdCopy.PerformClick()
-            Assert.Equal("before", Clipboard.GetText())
-            f.ResToolStripMenuItem.PerformClick()
-            Assert.True(f.ResToolStripMenuItem.Checked)
-            Assert.False(f.ResolveOffToolStripMenuItem1.Checked)
-            f.cmdCopy.PerformClick()
-            Assert.Equal(vbCrLf, Clipboard.GetText())
+            ' The Options menu's pair, then the tray menu's pair.
+            For Each menu As ToolStripMenuItem() In {New ToolStripMenuItem() {f.ResolveOnToolStripMenuItem, f.ResolveOffToolStripMenuItem},
+                                                     New ToolStripMenuItem() {f.ResToolStripMenuItem, f.ResolveOffToolStripMenuItem1}}
+                menu(0).PerformClick()
+                Assert.Equal({True, False}, {menu(0).Checked, menu(1).Checked})
+                f.cmdCopy.PerformClick()
+                Assert.Equal(vbCrLf, Clipboard.GetText())
+                Clipboard.SetDataObject("before")
+                menu(1).PerformClick()
+                Assert.Equal({False, True}, {menu(0).Checked, menu(1).Checked})
+                f.cmdCopy.PerformClick()
+                Assert.Equal("before", Clipboard.GetText())
+            Next
         End Using
     End Sub
 
