@@ -63,10 +63,15 @@ Public Class CaptureTests
                 SendUdp("127.0.0.2")
                 Assert.True(PumpUntil(Function() f.nfi.Text = "United Kingdom London England"))
                 Assert.Equal(UkCopy, f.nfi.BalloonTipText)
+                Assert.True(f.nfi.Visible)
                 Assert.Equal(UkCopy, Clipboard.GetText())
                 Clipboard.SetDataObject("before")
                 Raise(f.nfi, "OnBalloonTipClicked", EventArgs.Empty)
                 Assert.Equal(UkCopy, Clipboard.GetText())
+                Dim shown As Integer = 0
+                AddHandler f.nfi.BalloonTipShown, Sub() shown += 1
+                f.ShowInfoBubbleToolStripMenuItem.PerformClick()
+                Assert.Equal(1, shown)
             Finally
                 f.StopToolStripMenuItem.PerformClick()
             End Try
