@@ -14,7 +14,8 @@ Public Class receiver
     Dim copytext As String = String.Empty
 
     ''' <summary>
-    ''' End stops the whole process, capture included.
+    ''' End stops the whole process, capture included. The device is closed first, as under Mono
+    ''' End never returns while a capture is still running; the Exit menus do the same.
     ''' </summary>
     Private Sub receiver_FormClosed(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.FormClosedEventArgs) _
@@ -104,6 +105,7 @@ Public Class receiver
     ''' This runs on the capture thread. It only hands the source address to fapster and leaves all
     ''' control updates to the timer on the UI thread.
     ''' </summary>
+    ' PacketCapture is a ref struct, which Visual Basic takes only in a member marked Obsolete.
     <Obsolete>
     Private Sub device_OnPacketArrival(ByVal sender As Object, ByVal e As PacketCapture)
         Dim pkt As Packet = e.GetPacket().GetPacket()
