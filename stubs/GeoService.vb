@@ -65,8 +65,9 @@ Public Module GeoService
     Private Function Lookup(ByVal address As IPAddress, ByVal rows As List(Of String())) As XElement
         Dim response As New XElement("Response")
         Dim found As String() = Nothing
+        Dim value As Long = ToNumber(address)
         For Each row As String() In rows
-            If ToNumber(IPAddress.Parse(row(0))) <= ToNumber(address) AndAlso ToNumber(address) <= ToNumber(IPAddress.Parse(row(1))) Then
+            If ToNumber(IPAddress.Parse(row(0))) <= value AndAlso value <= ToNumber(IPAddress.Parse(row(1))) Then
                 found = row
                 Exit For
             End If

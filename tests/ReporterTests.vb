@@ -1,19 +1,21 @@
 Public Class ReporterTests
 
+    Private Shared Sub AddTimes(ByVal reporter As fapperReporter, ByVal address As String, ByVal times As Integer)
+        For i As Integer = 1 To times
+            reporter.addIpToArray(address)
+        Next
+    End Sub
+
     <Fact>
     Public Sub ReportsANewPeerOnceWhenTheLastTenAddressesAgree()
         Dim reporter As New fapperReporter
-        For i As Integer = 1 To 9
-            reporter.addIpToArray("127.0.0.2")
-        Next
+        AddTimes(reporter, "127.0.0.2", 9)
         Assert.False(reporter.isNewConnection(False))
-        reporter.addIpToArray("127.0.0.3")
+        AddTimes(reporter, "127.0.0.3", 1)
         Assert.False(reporter.isNewConnection(False))
-        For i As Integer = 1 To 9
-            reporter.addIpToArray("127.0.0.2")
-        Next
+        AddTimes(reporter, "127.0.0.2", 9)
         Assert.False(reporter.isNewConnection(False))
-        reporter.addIpToArray("127.0.0.2")
+        AddTimes(reporter, "127.0.0.2", 1)
         Assert.True(reporter.isNewConnection(False))
         Assert.Equal("127.0.0.2", reporter.ConnectingAddress)
         Assert.False(reporter.isNewConnection(False))
@@ -22,9 +24,7 @@ Public Class ReporterTests
     <Fact>
     Public Sub NewPeerGetsItsHostNameOnlyWhileResolving()
         Dim reporter As New fapperReporter
-        For i As Integer = 1 To 10
-            reporter.addIpToArray("127.0.0.1")
-        Next
+        AddTimes(reporter, "127.0.0.1", 10)
         Assert.True(reporter.isNewConnection(True))
         Assert.Equal("localhost", reporter.HostAddress)
         reporter.ConnectingAddress = ""
