@@ -53,7 +53,8 @@ Public Class receiver
         ' The button caption doubles as the running flag. The Start and Stop menu handlers compare
         ' against the same literal, so a caption change must be mirrored there.
         If cmdStart.Text = "&Start Capture" Then
-            If cmbAdapter.SelectedIndex = -1 Then
+            ' With no devices found, the only item is the placeholder, which is no adapter.
+            If cmbAdapter.SelectedIndex = -1 OrElse device.Count = 0 Then
                 MsgBox("SELECT AN ADAPTER FIRST", MsgBoxStyle.Exclamation, "derp!")
                 Me.Show()
                 cmbAdapter.Focus()
@@ -158,9 +159,14 @@ Public Class receiver
                 Next
 
             Catch ex As Exception
-                ' Any network, XML or missing-element failure ends up here. Fields assigned before
-                ' the failure keep their new values, and the rest keep their previous ones.
+                ' Any network, XML or missing-element failure ends up here. The other fields are
+                ' cleared, so none of them is left over from the previous address.
                 fapster.Country = "GEOCODING SERVICE IS DOWN!"
+                fapster.Region = ""
+                fapster.City = ""
+                fapster.ZipCode = ""
+                fapster.Latitude = ""
+                fapster.Longitude = ""
 
             End Try
             lblCity.Text = fapster.City
