@@ -113,7 +113,7 @@ Public Class fapperReporter
     ''' then False until the peer changes.
     ''' </summary>
     Public Function isNewConnection(ByVal resolve As Boolean) As Boolean
-        Dim lastfir As String = Me._ConnectingAddress
+        Dim lastIP As String = Me._ConnectingAddress
         Dim firstIP As String = ""
         If (_ipArray.Count >= 10) Then
             For i As Integer = 1 To _ipArray.Count
@@ -126,7 +126,7 @@ Public Class fapperReporter
         Else
             Return False
         End If
-        If lastfir = firstIP Then
+        If lastIP = firstIP Then
             Return False
         Else
             ' ConnectingAddress is updated before the lookup, so a repeat call on the same buffer
