@@ -137,13 +137,13 @@ Public Class receiver
             Try
                 'use freegeoip webservice
                 Dim httpGeoWebRequest As System.Net.HttpWebRequest = System.Net.WebRequest.Create("http://freegeoip.appspot.com/xml/" & lblIncomingIP.Text)
-                Dim httpGEoWebResponse As System.Net.HttpWebResponse = httpGeoWebRequest.GetResponse()
-                Dim datastream As IO.StreamReader = New IO.StreamReader(httpGEoWebResponse.GetResponseStream)
-                Dim sitr As String = datastream.ReadToEnd()
+                Dim httpGeoWebResponse As System.Net.HttpWebResponse = httpGeoWebRequest.GetResponse()
+                Dim datastream As IO.StreamReader = New IO.StreamReader(httpGeoWebResponse.GetResponseStream)
+                Dim responseText As String = datastream.ReadToEnd()
                 datastream.Close()
 
                 Dim xmlcity As New Xml.XmlDocument
-                xmlcity.LoadXml(sitr)
+                xmlcity.LoadXml(responseText)
 
                 ' Only a root element named Response is read. If a child element is missing, Item
                 ' returns Nothing and the exception falls through to the catch below.
