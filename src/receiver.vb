@@ -115,9 +115,6 @@ Public Class receiver
         If udp IsNot Nothing Then
             Dim ip As IpPacket = CType(udp.ParentPacket, IpPacket)
             Dim srcIP As System.Net.IPAddress = ip.SourceAddress
-            Dim destIP As System.Net.IPAddress = ip.DestinationAddress
-            Dim srcPort As Int32 = udp.SourcePort
-            Dim destPort As Int32 = udp.DestinationPort
             Try
                 ' Errors are swallowed here so they do not escape into the capture loop.
                 fapster.addIpToArray(srcIP.ToString)
