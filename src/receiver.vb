@@ -5,7 +5,7 @@ Imports PacketDotNet
 
 Public Class receiver
     Dim CaptureThread As Thread
-    Dim device As LibPcapLiveDeviceList = LibPcapLiveDeviceList.Instance
+    Dim devices As LibPcapLiveDeviceList = LibPcapLiveDeviceList.Instance
 
     Dim selectedDevice As LibPcapLiveDevice
     Dim portnum As Integer = 0
@@ -36,14 +36,14 @@ Public Class receiver
         ResolveOffToolStripMenuItem.Checked = True
         ResolveOffToolStripMenuItem1.Checked = True
         StopToolStripMenuItem.Checked = True
-        If device.Count = 0 Then
+        If devices.Count = 0 Then
             cmbAdapter.Items.Add("NO DEVICES FOUND ASSHOLE")
             Exit Sub
         End If
 
         Dim desc As LibPcapLiveDevice
 
-        For Each desc In device
+        For Each desc In devices
             cmbAdapter.Items.Add(If(desc.Description, desc.Name))
         Next
        
@@ -54,7 +54,7 @@ Public Class receiver
         ' against the same literal, so a caption change must be mirrored there.
         If cmdStart.Text = "&Start Capture" Then
             ' With no devices found, the only item is the placeholder, which is no adapter.
-            If cmbAdapter.SelectedIndex = -1 OrElse device.Count = 0 Then
+            If cmbAdapter.SelectedIndex = -1 OrElse devices.Count = 0 Then
                 MsgBox("SELECT AN ADAPTER FIRST", MsgBoxStyle.Exclamation, "derp!")
                 Me.Show()
                 cmbAdapter.Focus()
@@ -67,7 +67,7 @@ Public Class receiver
             ' this one.
             fapster.MyIPAddress = System.Net.Dns.GetHostByName(System.Net.Dns.GetHostName).AddressList(0).ToString
 
-            For Each desc As LibPcapLiveDevice In device
+            For Each desc As LibPcapLiveDevice In devices
                 ' Adapters are matched by description. If two share one, the last match is used.
                 If If(desc.Description, desc.Name) = cmbAdapter.SelectedItem.ToString Then
                     selectedDevice = desc
